@@ -21,7 +21,7 @@ Module Common
 
     Try
       If sMSIURI.Length > 0 Then
-        gsMSIPath = $"{GetKeyEx(Microsoft.Win32.RegistryHive.CurrentUser, "Software\Microsoft\Windows\CurrentVersion\Explorer\Shell Folders", "{374DE290-123F-4565-9164-39C4925E467B}")}\{sMSIURI.Substring(sMSIURI.LastIndexOf("/"c) + 1)}"
+        gsMSIPath = $"{GetKeyEx(Microsoft.Win32.RegistryHive.CurrentUser, "Software\Microsoft\Windows\CurrentVersion\Explorer\Shell Folders", "{374DE290-123F-4565-9164-39C4925E467B}")}\{sMSIURI.Split("?"c)(0).Split("/"c).Last}"
         If Not System.IO.File.Exists(gsMSIPath) Then
           Using webClient As New System.Net.WebClient
             webClient.DownloadFile(sMSIURI, gsMSIPath)
@@ -88,7 +88,7 @@ Module Common
     Try
       Dim aRV As New Dictionary(Of String, String)
       If (sCommandLine.Length > 0) Then
-        sCommandLine = sCommandLine.Substring(sCommandLine.IndexOf(".exe") + 5).Trim
+        sCommandLine = sCommandLine.Substring(sCommandLine.IndexOf(".exe", StringComparison.OrdinalIgnoreCase) + 5).Trim
 
         Dim bQuotes As Boolean = False
         Dim sbCommandLine As New Text.StringBuilder
@@ -113,8 +113,8 @@ Module Common
           Dim aKeys() As String
 
           With sEntry
-            If .Contains("=") Then
-              sEntry = .Replace("=", "·")
+            If .Split(" "c)(0).Contains("=") Then
+              sEntry = $"{ .Substring(0, .IndexOf("="c))}·{ .Substring(.IndexOf("="c) + 1)}"
             ElseIf .Contains(" ") Then
               sEntry = $"{ .Substring(0, .IndexOf(" "c))}·{ .Substring(.IndexOf(" "c) + 1)}"
             Else
@@ -127,11 +127,11 @@ Module Common
           If bStripQuotes Then
             Dim sValue As String = aKeys(1)
             If sValue.Length > 0 AndAlso sValue.Substring(0, 1) = ControlChars.Quote Then
-              aKeys(1) = sValue.Substring(1, sValue.LastIndexOf(ControlChars.Quote) - 1)
+              aKeys(1) = sValue.Substring(1, If(sValue.LastIndexOf(ControlChars.Quote) > 0, sValue.LastIndexOf(ControlChars.Quote), sValue.Length) - 1)
             End If
           End If
 
-          aRV.Add(aKeys(0).ToUpper, aKeys(1))
+          aRV(aKeys(0).ToUpper) = aKeys(1)
         Next n
       End If
       Return aRV
@@ -173,6 +173,7 @@ Module Common
         oKey = oBase.OpenSubKey(sSubKey)
         If oKey IsNot Nothing Then
           oRV = oKey.GetValue(sProperty, sDefault).ToString
+          oKey.Close()
         End If
       End If
     Catch ex As Exception

@@ -10,11 +10,14 @@ Public Class JobTests
     oRun.Dispose()
   End Sub
 
-  <Fact>
-  Public Sub Download_SavesTheFileInTheDownloadsFolder()
+  ' An address with a query keeps its "=" in the value and leaves the query out of the file name.
+  <Theory>
+  <InlineData("Application.msi")>
+  <InlineData("Application.msi?v=2")>
+  Public Sub Download_SavesTheFileInTheDownloadsFolder(sAddress As String)
     Dim sServed As String = oRun.AddPackage("Application.msi")
 
-    oRun.Run($"-d \""{oRun.sURL}/Application.msi\"" -q")
+    oRun.Run($"-d \""{oRun.sURL}/{sAddress}\"" -q")
 
     Assert.Equal(File.ReadAllBytes(sServed), File.ReadAllBytes(Path.Combine(oRun.sDownloads, "Application.msi")))
   End Sub

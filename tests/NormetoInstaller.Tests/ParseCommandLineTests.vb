@@ -12,9 +12,9 @@ Public Class ParseCommandLineTests
 
   <Fact>
   Public Sub NameEqualsValue_AndBareSwitch()
-    Dim aSwitches = Common.ParseCommandLine("C:\App\NormetoInstaller.exe --download=""http://host/app.msi"" -purge", True)
+    Dim aSwitches = Common.ParseCommandLine("C:\App\NormetoInstaller.exe --download=""http://host/app.msi?v=2"" -purge", True)
 
-    Assert.Equal("http://host/app.msi", aSwitches("DOWNLOAD"))
+    Assert.Equal("http://host/app.msi?v=2", aSwitches("DOWNLOAD"))
     Assert.Equal(" ", aSwitches("PURGE"))
   End Sub
 
@@ -26,8 +26,8 @@ Public Class ParseCommandLineTests
   End Sub
 
   <Fact>
-  Public Sub RepeatedSwitch_GivesAnEmptyResult()
-    Assert.Empty(Common.ParseCommandLine("C:\App\NormetoInstaller.exe -q -q", True))
+  Public Sub RepeatedSwitch_KeepsTheLastValue()
+    Assert.Equal("b", Common.ParseCommandLine("C:\App\NormetoInstaller.exe -w a -w b", True)("W"))
   End Sub
 
 End Class
