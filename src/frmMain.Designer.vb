@@ -46,7 +46,7 @@ Partial Class frmMain
         Me.Label14 = New System.Windows.Forms.Label()
         Me.Label12 = New System.Windows.Forms.Label()
         Me.Label11 = New System.Windows.Forms.Label()
-        Me.pnlInvalid = New System.Windows.Forms.Label()
+        Me.lblInvalid = New System.Windows.Forms.Label()
         Me.lblExtra = New System.Windows.Forms.Label()
         Me.pnlBody = New System.Windows.Forms.Panel()
         Me.lblStatus = New System.Windows.Forms.Label()
@@ -147,7 +147,7 @@ Partial Class frmMain
         '
         Me.pnlHelp.BackColor = System.Drawing.Color.Maroon
         Me.pnlHelp.Controls.Add(Me.pnlSyntax)
-        Me.pnlHelp.Controls.Add(Me.pnlInvalid)
+        Me.pnlHelp.Controls.Add(Me.lblInvalid)
         Me.pnlHelp.Controls.Add(Me.lblExtra)
         Me.pnlHelp.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.pnlHelp.Location = New System.Drawing.Point(0, 34)
@@ -352,17 +352,17 @@ Partial Class frmMain
         Me.Label11.TabIndex = 10
         Me.Label11.Text = "Download and Install:"
         '
-        'pnlInvalid
+        'lblInvalid
         '
-        Me.pnlInvalid.BackColor = System.Drawing.Color.Transparent
-        Me.pnlInvalid.Dock = System.Windows.Forms.DockStyle.Top
-        Me.pnlInvalid.ForeColor = System.Drawing.Color.Gold
-        Me.pnlInvalid.Location = New System.Drawing.Point(0, 0)
-        Me.pnlInvalid.Margin = New System.Windows.Forms.Padding(4)
-        Me.pnlInvalid.Name = "pnlInvalid"
-        Me.pnlInvalid.Size = New System.Drawing.Size(707, 65)
-        Me.pnlInvalid.TabIndex = 19
-        Me.pnlInvalid.Text = "Invalid Syntax: $"
+        Me.lblInvalid.BackColor = System.Drawing.Color.Transparent
+        Me.lblInvalid.Dock = System.Windows.Forms.DockStyle.Top
+        Me.lblInvalid.ForeColor = System.Drawing.Color.Gold
+        Me.lblInvalid.Location = New System.Drawing.Point(0, 0)
+        Me.lblInvalid.Margin = New System.Windows.Forms.Padding(4)
+        Me.lblInvalid.Name = "lblInvalid"
+        Me.lblInvalid.Size = New System.Drawing.Size(707, 65)
+        Me.lblInvalid.TabIndex = 19
+        Me.lblInvalid.Text = "Invalid Syntax: $"
         '
         'lblExtra
         '
@@ -461,5 +461,5 @@ Partial Class frmMain
     Friend WithEvents Label8 As Label
     Friend WithEvents lblVersion As Label
     Friend WithEvents pnlSyntax As Panel
-    Friend WithEvents pnlInvalid As Label
+    Friend WithEvents lblInvalid As Label
 End Class

@@ -65,10 +65,10 @@ Partial Public Class frmMain
           If gaCommandLine.Count > 0 Then
             ' The offset of 5 skips ".exe" plus the character after it, so only the arguments
             ' are shown; "C:\App\Installer.exe -z" shows "-z".
-            pnlInvalid.Text = "Invalid Syntax: " & Environment.NewLine & gsCommandLine.Substring(gsCommandLine.IndexOf(".exe", StringComparison.OrdinalIgnoreCase) + 5)
+            lblInvalid.Text = "Invalid Syntax: " & Environment.NewLine & gsCommandLine.Substring(gsCommandLine.IndexOf(".exe", StringComparison.OrdinalIgnoreCase) + 5)
           Else
-            pnlInvalid.Visible = False
-            pnlInvalid.Dock = DockStyle.None
+            lblInvalid.Visible = False
+            lblInvalid.Dock = DockStyle.None
           End If
 
           pnlHelp.Visible = True

@@ -19,7 +19,7 @@ Public Class HelpWindowTests
     Using oForm As frmMain = ShowHelpWindow("/opt/Normeto/NormetoInstaller.exe")
       Assert.True(oForm.pnlHelp.Visible)
       Assert.False(oForm.pnlBody.Visible)
-      Assert.False(oForm.pnlInvalid.Visible)
+      Assert.False(oForm.lblInvalid.Visible)
     End Using
   End Sub
 
@@ -27,8 +27,8 @@ Public Class HelpWindowTests
   Public Sub UnknownSwitch_ShowsInvalidSyntaxAndTheSwitchesGiven()
     Using oForm As frmMain = ShowHelpWindow("/opt/Normeto/NormetoInstaller.exe -z")
       Assert.True(oForm.pnlHelp.Visible)
-      Assert.True(oForm.pnlInvalid.Visible)
-      Assert.Equal("Invalid Syntax: " & Environment.NewLine & "-z", oForm.pnlInvalid.Text)
+      Assert.True(oForm.lblInvalid.Visible)
+      Assert.Equal("Invalid Syntax: " & Environment.NewLine & "-z", oForm.lblInvalid.Text)
     End Using
   End Sub
 
