@@ -94,7 +94,7 @@ Module Common
         Dim sbCommandLine As New Text.StringBuilder
 
         For Each sCharacter As String In sCommandLine
-          ' Replace special characters inlcosed in quotes
+          ' Replace special characters enclosed in quotes
           If sCharacter = ControlChars.Quote Then bQuotes = Not bQuotes
           If sCharacter = "-" Then If bQuotes Then sCharacter = "¥"
           If sCharacter = "/" Then If bQuotes Then sCharacter = "ƒ"
@@ -144,7 +144,7 @@ Module Common
   <Diagnostics.DebuggerStepThrough()>
   Public Function GetKeyEx(ByVal oHive As Microsoft.Win32.RegistryHive, ByVal sSubKey As String, ByVal sProperty As String, Optional ByVal sDefault As String = "") As String
 
-    Dim oRV As String = sDefault
+    Dim sRV As String = sDefault
 
     Try
       If (sSubKey.Length > 0) Then
@@ -172,14 +172,14 @@ Module Common
 
         oKey = oBase.OpenSubKey(sSubKey)
         If oKey IsNot Nothing Then
-          oRV = oKey.GetValue(sProperty, sDefault).ToString
+          sRV = oKey.GetValue(sProperty, sDefault).ToString
           oKey.Close()
         End If
       End If
     Catch ex As Exception
     End Try
 
-    Return oRV
+    Return sRV
 
   End Function
 

@@ -87,14 +87,14 @@ Partial Public Class frmMain
     Try
       ' An empty application name means there is nothing to wait for, so the installer runs on
       ' the first tick.
-      Dim bFound As Boolean = gsApplication.Length = 0
+      Dim bExited As Boolean = gsApplication.Length = 0
 
-      If Not bFound Then
+      If Not bExited Then
         ' The process counts as exited once no process with this name is left.
-        bFound = Process.GetProcessesByName(gsApplication).Count = 0
+        bExited = Process.GetProcessesByName(gsApplication).Count = 0
       End If
 
-      If bFound Then
+      If bExited Then
         ' Stopping first keeps a later tick from starting the install sequence again.
         poTimer.Stop()
         Common.RunInstaller()
