@@ -1,7 +1,7 @@
 Namespace My
 Partial Class MyApplication
     <DebuggerStepThrough()>
-    Private Sub Main(sender As Object, oStartup As ApplicationServices.StartupEventArgs) Handles Me.Startup
+    Private Sub MyApplication_Startup(sender As Object, oStartup As ApplicationServices.StartupEventArgs) Handles Me.Startup
         gsCommandLine = Environment.CommandLine
         gaCommandLine = Common.ParseCommandLine(gsCommandLine, True)
 
